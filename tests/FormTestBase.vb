@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports BlackjackCardCounter
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,5 +1,4 @@
 Imports System.Threading
-Imports BlackjackCardCounter
 
 ''' <summary>
 ''' One test for each job of the program, driven through the default instance of Form1.

@@ -1,5 +1,3 @@
-Imports BlackjackCardCounter
-
 ''' <summary>
 ''' The rules that the jobs rest on: bets, tips, true count, the shoe, undo, strategy loading,
 ''' the Strategy menu and the checks of Save in Edit Strategies.
