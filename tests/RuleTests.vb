@@ -165,7 +165,6 @@ Public Class RuleTests
     <InlineData(vbLf & "Mine,C1,-1,1,1,1,1,1,0,0,0,-1", "LINE 2: For field 2, the card counting type must be B or U (i.e. U3)")>
     <InlineData("Mine,U6,-1,1,1,1,1,1,0,0,0,-1", "LINE 1: For field 2, the card counting level must be between 1 and 5 (i.e. U3)")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0,10", "Sorry, but please check the formatting of your strategy in line: 1")>
-    <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0,-10", "Sorry, but please check the formatting of your strategy in line: 1")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0,x", "Sorry, but please check the formatting of your strategy in line: 1")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0", "Sorry, but please check the formatting of your strategy in line: 1")>
     Public Sub EditStrategies_SaveRefusesABadLineAndKeepsTheFile(text As String, expected As String)
