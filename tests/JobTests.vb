@@ -198,6 +198,27 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub WebLink_HandsTheAddressToTheBrowser()
+        Dim opened As String = Path.Combine(Path.GetTempPath(), "blackjack-test-opened.txt")
+        Dim browser As String = Path.Combine(Path.GetTempPath(), "blackjack-test-browser.sh")
+        File.Delete(opened)
+        File.WriteAllText(browser, "echo ""$1"" >> " & opened & vbLf)
+        Dim savedBrowser As String = Environment.GetEnvironmentVariable("BROWSER")
+        Environment.SetEnvironmentVariable("BROWSER", "sh " & browser)
+        Try
+            Dim form As Form1 = StartForm1()
+
+            form.FrequentlyAskedQuestionsToolStripMenuItem.PerformClick()
+
+            Assert.True(SpinWait.SpinUntil(Function() File.Exists(opened), 10000))
+            Assert.Equal("http://www.strategy-site.example/faq/", File.ReadAllText(opened).Trim())
+            Assert.True(form.Visible)
+        Finally
+            Environment.SetEnvironmentVariable("BROWSER", savedBrowser)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FileExit_ClosesTheMainWindow()
         Dim form As Form1 = StartForm1()
 
