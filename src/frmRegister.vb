@@ -4,17 +4,18 @@
 Public Class frmRegister
 
     Private Sub btnRegister_Click(sender As Object, e As EventArgs) Handles btnRegister.Click
+        Dim strKey As String = Trim(txtLicenseKey.Text)
         Dim strAnswer As String = ""
         Try
             Using client As New System.Net.WebClient()
-                strAnswer = client.DownloadString("http://www.strategy-site.example/license/?key=" & Uri.EscapeDataString(Trim(txtLicenseKey.Text)))
+                strAnswer = client.DownloadString("http://www.strategy-site.example/license/?key=" & Uri.EscapeDataString(strKey))
             End Using
         Catch ex As System.Net.WebException
             ' No answer from the server is no acceptance.
         End Try
 
         If Trim(strAnswer) = "VALID" Then
-            My.Settings.MyLicenseKey = Trim(txtLicenseKey.Text)
+            My.Settings.MyLicenseKey = strKey
             My.Settings.Save()
             Form1.LoadStrategiesToMenu()
             MsgBox("Thank you for registering!")
