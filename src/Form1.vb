@@ -12,7 +12,7 @@ Public Class Form1
     Dim iTotalActionCharacters As Integer = 15
 
     ' --- CARD COUNTER VARS ---------------
-    Dim strRunningCount As Integer = 0
+    Dim strRunningCount As Double = 0
     Dim strInsuranceCount As Integer = 0
     ''' <summary>
     ''' Matches the type of the built-in Red Seven strategy.
@@ -31,8 +31,14 @@ Public Class Form1
         If Len(My.Settings.CurrentStrategy) > 0 Then
             LoadStrategy(My.Settings.CurrentStrategy)
             ' Menu items are named "Strategy" followed by the strategy name, as built in
-            ' LoadStrategiesToMenu.
-            CType(StrategyToolStripMenuItem.DropDownItems("Strategy" & My.Settings.CurrentStrategy), ToolStripMenuItem).Checked = True
+            ' LoadStrategiesToMenu. A strategy from the file is not listed without a license key,
+            ' so the start falls back to the default one.
+            Dim savedItem As ToolStripMenuItem = StrategyToolStripMenuItem.DropDownItems("Strategy" & My.Settings.CurrentStrategy)
+            If savedItem Is Nothing Then
+                LoadDefaultStrategy()
+            Else
+                savedItem.Checked = True
+            End If
         Else
             LoadDefaultStrategy()
         End If
@@ -603,6 +609,8 @@ Public Class Form1
             ' subtracted from the running count.
             If IsNumeric(fActionToRemove) And IsArray(arrStrategy) Then
                 lblCount.Text = lblCount.Text - arrStrategy(fActionToRemove + 1)
+                ' The insurance tally is taken back as ButtonClickHandler counted it.
+                If fActionToRemove = 10 Then strInsuranceCount += 2 Else strInsuranceCount -= 1
             ElseIf Trim(fActionToRemove) = "+" Then
                 lblCount.Text = lblCount.Text - 1
             ElseIf Trim(fActionToRemove) = "-" Then

@@ -70,11 +70,11 @@ Partial Public Class frmStrategies
                             ElseIf curArr = 1 And Len(arrValues(curArr)) = 2 Then  ' second column contains card counting type and level
 
                                 ' Only a two-character field 2 gets the type and level check; any
-                                ' other length falls to the numeric range rule below.
+                                ' other length is a formatting error below.
                                 strType = Strings.Left(arrValues(curArr), 1)
-                                ' A non-digit second character makes this implicit conversion to
-                                ' Integer throw InvalidCastException.
-                                intLevel = Strings.Right(arrValues(curArr), 1)
+                                ' Val reads a non-digit second character as 0, which the level
+                                ' check below refuses.
+                                intLevel = Val(Strings.Right(arrValues(curArr), 1))
 
                                 ' first check the type (Base or Unbalanced)
                                 If UCase(strType) = "B" Or UCase(strType) = "U" Then
@@ -98,7 +98,7 @@ Partial Public Class frmStrategies
 
 
                                 ' rather than checking for each type and also that it's between 1 and 5, just combine them, so if one digit in Left then it will exclude very low and high numbers
-                            ElseIf IsNumeric(arrValues(curArr)) Then
+                            ElseIf curArr > 1 And IsNumeric(arrValues(curArr)) Then
                                 ' Fields compare as numbers: values strictly between -10 and 10
                                 ' pass, e.g. -9 or 9.5, while 10 fails.
                                 If arrValues(curArr) < 10 And arrValues(curArr) > -10 Then

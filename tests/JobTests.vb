@@ -176,6 +176,11 @@ Public Class JobTests
         Assert.Equal("0", form.lblCount.Text)
         Assert.True(StrategyMenuItem(form, "StrategyHi-Lo").Checked)
         Assert.False(StrategyMenuItem(form, "StrategyRed Seven").Checked)
+        form.Dispose()
+
+        form = StartForm1()
+        Assert.Equal("Red Seven (U1)", form.lblStrategy.Text)
+        Assert.True(StrategyMenuItem(form, "StrategyRed Seven").Checked)
     End Sub
 
     <Fact>

@@ -55,6 +55,11 @@ Public Class RuleTests
 
         form.btnTen.PerformClick()
         Assert.Equal("NO", form.lblInsurance.Text)
+
+        form.btnUndo.PerformClick()
+        Assert.Equal("YES", form.lblInsurance.Text)
+        form.btnUndo.PerformClick()
+        Assert.Equal("NO", form.lblInsurance.Text)
     End Sub
 
     <Fact>
@@ -164,6 +169,7 @@ Public Class RuleTests
     <InlineData(" ,B1,-1,1,1,1,1,1,0,0,0,-1", "LINE 1: Strategy name cannot be blank.")>
     <InlineData(vbLf & "Mine,C1,-1,1,1,1,1,1,0,0,0,-1", "LINE 2: For field 2, the card counting type must be B or U (i.e. U3)")>
     <InlineData("Mine,U6,-1,1,1,1,1,1,0,0,0,-1", "LINE 1: For field 2, the card counting level must be between 1 and 5 (i.e. U3)")>
+    <InlineData("Mine,UX,-1,1,1,1,1,1,0,0,0,-1", "LINE 1: For field 2, the card counting level must be between 1 and 5 (i.e. U3)")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0,10", "Sorry, but please check the formatting of your strategy in line: 1")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0,x", "Sorry, but please check the formatting of your strategy in line: 1")>
     <InlineData("Mine,U1,-1,1,1,1,1,1,0,0,0", "Sorry, but please check the formatting of your strategy in line: 1")>
