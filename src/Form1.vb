@@ -104,7 +104,7 @@ Public Class Form1
         ' Formula: 
         ' - (Running Count / Counter Level) / ((Decks Used * 52 - (Card Count)) / 52
 
-        If UCase(GetCardCouterType()) = "U" Then
+        If UCase(GetCardCounterType()) = "U" Then
             ' Both built-in strategies are type U, so they always show N/A here.
             lblTrueCount.Text = "N/A"
         Else
@@ -114,7 +114,7 @@ Public Class Form1
                 ' level 2, 8 decks with 104 cards counted gives 6 / 2 / ((416 − 104) / 52) = 0.5.
                 ' The divisor never reaches zero, because UpdateCardsCounted resets the shoe
                 ' before the last card is counted.
-                Dim fFinalPerc As Double = ((strRunningCount) / GetCardCouterLevel()) / (((txtDecksUsed.Text * 52) - GetCardsCounted()) / 52)
+                Dim fFinalPerc As Double = ((strRunningCount) / GetCardCounterLevel()) / (((txtDecksUsed.Text * 52) - GetCardsCounted()) / 52)
                 ' FormatNumber rounds to two decimals. Example: 0.4166 becomes 0.42.
                 fFinalPerc = FormatNumber(fFinalPerc, 2)
                 lblTrueCount.Text = fFinalPerc
@@ -413,7 +413,7 @@ Public Class Form1
     ''' strCCType is a type letter and a level digit. Example: "U3" gives type "U" and level "3".
     ''' Any other length falls back to "U" and "1".
     ''' </summary>
-    Private Function GetCardCouterType() As String
+    Private Function GetCardCounterType() As String
         Dim fCCType As String = "U"
         If Len(strCCType) = 2 Then
             fCCType = Mid(strCCType, 1, 1)
@@ -421,7 +421,7 @@ Public Class Form1
         Return fCCType
     End Function
 
-    Private Function GetCardCouterLevel() As String
+    Private Function GetCardCounterLevel() As String
         Dim fCCLevel As String = "1"
         If Len(strCCType) = 2 Then
             fCCLevel = Mid(strCCType, 2, 1)
@@ -479,7 +479,7 @@ Public Class Form1
     Private Sub UpdateStartingCount()
         ' Balanced True Count: https://www.uk-gambling.co.uk/blackjack/blackjack-strategy/card-counting/balanced-true-count/
         ' Balanced counts start at 0, unbalanced counts at (# of Decks * -2).
-        If UCase(GetCardCouterType()) = "B" Then
+        If UCase(GetCardCounterType()) = "B" Then
             lblCount.Text = 0
         ElseIf IsNumeric(txtDecksUsed.Text) And Len(txtDecksUsed.Text) > 0 Then
             ' Example: 8 decks starts at -16.
