@@ -12,8 +12,8 @@ Public Class Form1
     Dim iTotalActionCharacters As Integer = 15
 
     ' --- CARD COUNTER VARS ---------------
-    Dim strRunningCount As Double = 0
-    Dim strInsuranceCount As Integer = 0
+    Dim dRunningCount As Double = 0
+    Dim iInsuranceCount As Integer = 0
     ''' <summary>
     ''' Matches the type of the built-in Red Seven strategy.
     ''' </summary>
@@ -79,9 +79,9 @@ Public Class Form1
                         ' The insurance tally does not use the strategy values. Ten-value cards
                         ' count -2 and all others +1, so a full deck nets 36 − 32 = +4.
                         If fTag = 10 Then
-                            strInsuranceCount -= 2
+                            iInsuranceCount -= 2
                         Else
-                            strInsuranceCount += 1
+                            iInsuranceCount += 1
                         End If
 
                         ' The tag is recorded rather than the value, so undo can look the card
@@ -109,15 +109,15 @@ Public Class Form1
             lblTrueCount.Text = "N/A"
         Else
             If IsNumeric(lblCount.Text) And IsNumeric(lblTrueCount.Text) Then
-                strRunningCount = lblCount.Text
+                dRunningCount = lblCount.Text
                 ' True count = running count ÷ counter level ÷ decks left. Example: running 6,
                 ' level 2, 8 decks with 104 cards counted gives 6 / 2 / ((416 − 104) / 52) = 0.5.
                 ' The divisor never reaches zero, because UpdateCardsCounted resets the shoe
                 ' before the last card is counted.
-                Dim fFinalPerc As Double = ((strRunningCount) / GetCardCounterLevel()) / (((txtDecksUsed.Text * 52) - GetCardsCounted()) / 52)
+                Dim fTrueCount As Double = ((dRunningCount) / GetCardCounterLevel()) / (((txtDecksUsed.Text * 52) - GetCardsCounted()) / 52)
                 ' FormatNumber rounds to two decimals. Example: 0.4166 becomes 0.42.
-                fFinalPerc = FormatNumber(fFinalPerc, 2)
-                lblTrueCount.Text = fFinalPerc
+                fTrueCount = FormatNumber(fTrueCount, 2)
+                lblTrueCount.Text = fTrueCount
             End If
         End If
 
@@ -355,7 +355,7 @@ Public Class Form1
     Private Sub CheckInsurance()
         ' YES only when the tally is above the full-shoe total of 4 per deck. Example: 8 decks
         ' needs at least 33.
-        If strInsuranceCount >= (4 * txtDecksUsed.Text) + 1 Then
+        If iInsuranceCount >= (4 * txtDecksUsed.Text) + 1 Then
             lblInsurance.Text = "YES"
         Else
             lblInsurance.Text = "NO"
@@ -434,12 +434,12 @@ Public Class Form1
     ''' "1 of …".
     ''' </summary>
     Private Function GetCardsCounted() As Integer
-        Dim iSearchStr As String = InStr(lblCardsCounted.Text, " of ")
-        Dim iCardsCounted As String
+        Dim iSearchStr As Integer = InStr(lblCardsCounted.Text, " of ")
+        Dim sCardsCounted As String
         Dim iOut As Integer = 0
         If iSearchStr > 0 Then
-            iCardsCounted = Mid(lblCardsCounted.Text, 1, iSearchStr - 1)
-            If IsNumeric(iCardsCounted) Then iOut = iCardsCounted
+            sCardsCounted = Mid(lblCardsCounted.Text, 1, iSearchStr - 1)
+            If IsNumeric(sCardsCounted) Then iOut = sCardsCounted
         End If
         Return iOut
     End Function
@@ -489,8 +489,8 @@ Public Class Form1
         lblTrueCount.Text = 0
 
         ' Also clears the insurance tally, so a change of strategy or decks restarts it too.
-        strRunningCount = 0
-        strInsuranceCount = 0
+        dRunningCount = 0
+        iInsuranceCount = 0
 
         UpdateCountText()
         UpdateTrueCountText()
@@ -610,21 +610,21 @@ Public Class Form1
             If IsNumeric(fActionToRemove) And IsArray(arrStrategy) Then
                 lblCount.Text = lblCount.Text - arrStrategy(fActionToRemove + 1)
                 ' The insurance tally is taken back as ButtonClickHandler counted it.
-                If fActionToRemove = 10 Then strInsuranceCount += 2 Else strInsuranceCount -= 1
+                If fActionToRemove = 10 Then iInsuranceCount += 2 Else iInsuranceCount -= 1
             ElseIf Trim(fActionToRemove) = "+" Then
                 lblCount.Text = lblCount.Text - 1
             ElseIf Trim(fActionToRemove) = "-" Then
                 lblCount.Text = lblCount.Text + 1
             End If
 
-            Dim iOpeningBracket As Integer = InStr(lblCardsCounted.Text, " ")
+            Dim iFirstSpace As Integer = InStr(lblCardsCounted.Text, " ")
 
-            If iOpeningBracket > 0 Then
-                Dim strCardsCounted As Integer = Mid(lblCardsCounted.Text, 1, iOpeningBracket - 1)
-                If strCardsCounted > 0 Then
+            If iFirstSpace > 0 Then
+                Dim iCardsCounted As Integer = Mid(lblCardsCounted.Text, 1, iFirstSpace - 1)
+                If iCardsCounted > 0 Then
                     ' Steps back two because UpdateFields below adds one again. Example: "5 of
                     ' 416" becomes "3 of 416" and then shows "4 of 416".
-                    lblCardsCounted.Text = (strCardsCounted - 2) & " of " & (txtDecksUsed.Text * 52)
+                    lblCardsCounted.Text = (iCardsCounted - 2) & " of " & (txtDecksUsed.Text * 52)
                 End If
                 UpdateFields()
             End If
