@@ -7,7 +7,6 @@ Public Class Form1
     Public arrStrategyNum As Integer = 11
     Public arrStrategy(arrStrategyNum) As String
 
-    Dim iDivider As Integer = 2
     Dim strAllActions As String
     Dim iTotalActionCharacters As Integer = 15
 

@@ -31,7 +31,6 @@ Partial Public Class frmStrategies
         ' strError is never cleared, so one bad line anywhere blocks the save and the message
         ' shown is the last one set.
         Dim strError As String = ""
-        Dim curColumn As Integer = 0
         Dim curRow As Integer = 0
         Dim arrLines As Array
 
@@ -50,8 +49,6 @@ Partial Public Class frmStrategies
                 ' A line is checked field by field only when its highest index equals
                 ' Form1.arrStrategyNum, e.g. 3 means four fields.
                 arrValues = Split(arrLines(curRow), ",")   ' values are separated with a comma (,)
-
-                curColumn = curColumn + 1
 
                 If IsArray(arrValues) Then
 
