@@ -396,7 +396,7 @@ Public Class Form1
 
     Private Sub UpdateCardsCounted()
         ' Used for increasing the counters by 1
-        Dim fCardsCounted As String = GetCardsCounted()
+        Dim fCardsCounted As Integer = GetCardsCounted()
 
         ' The label never reaches the total. Example: with 8 decks, one more card at "415 of 416"
         ' shows the message and resets instead of showing "416 of 416".
