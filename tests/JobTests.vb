@@ -215,7 +215,7 @@ Public Class JobTests
 
             form.FrequentlyAskedQuestionsToolStripMenuItem.PerformClick()
 
-            Assert.True(SpinWait.SpinUntil(Function() File.Exists(opened), 10000))
+            Assert.True(SpinWait.SpinUntil(Function() File.Exists(opened) AndAlso File.ReadAllText(opened).EndsWith(vbLf), 10000))
             Assert.Equal("http://www.strategy-site.example/faq/", File.ReadAllText(opened).Trim())
             Assert.True(form.Visible)
         Finally
